@@ -7,6 +7,7 @@ Public Class Form1
 
         'グラフ生成
         Dim bmp As New Bitmap(PictureBox1.Width, PictureBox1.Height)
+        bmp.Dispose()
 
 
     End Sub
@@ -128,7 +129,7 @@ Public Class Form1
             Label3.Text = "・選べる場合　　：" + vbCrLf + "・ランダムの場合："
 
 
-            TextBox1.Text = NumericUpDown2.Value.ToString("c") + "　　" + vbCrLf + (Integer.Parse(CStr(NumericUpDown2.Value)) * WORK999).ToString("C") + "以上"
+            TextBox1.Text = NumericUpDown2.Value.ToString("c") + "　　" + vbCrLf + (Integer.Parse(CStr(NumericUpDown2.Value)) * (NoCount + 1)).ToString("C") + "以上"
         End If
 
 
