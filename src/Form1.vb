@@ -5,10 +5,6 @@ Public Class Form1
         RadioButton1.Checked = True
         RadioButton4.Checked = True
 
-        'グラフ生成
-        Dim bmp As New Bitmap(PictureBox1.Width, PictureBox1.Height)
-        bmp.Dispose()
-
 
     End Sub
 
@@ -21,7 +17,6 @@ Public Class Form1
 
         '100(%) * / 1(000) / 1(000)
         Dim NoCount As Integer = 100
-        Dim NextChk(50) As Boolean
         Dim HTable(10000000, 50) As Boolean
         Dim HCount(1000) As Integer
 
@@ -37,8 +32,7 @@ Public Class Form1
         Dim f20 As Font
         Dim f12 As Font
 
-        Dim Dd As Date = Now
-        R = New System.Random(Dd.Millisecond)
+        R = New System.Random(Now.Millisecond)
 
 
         WORK999 = 0
