@@ -29,7 +29,7 @@ Public Class Form1
         Dim g As Graphics
 
         'フォントオブジェクトを作成
-        Dim f20 As Font
+        Dim f16 As Font
         Dim f12 As Font
 
         R = New System.Random(Now.Millisecond)
@@ -134,7 +134,7 @@ Public Class Form1
         g = Graphics.FromImage(bmp)
 
         'フォントオブジェクトを作成
-        f20 = New Font("MS UI Gothic", 16)      'フォントファミリ名、サイズ
+        f16 = New Font("MS UI Gothic", 16)      'フォントファミリ名、サイズ
         f12 = New Font("MS UI Gothic", 12)      'フォントファミリ名、サイズ
         Dim KEIHOU As String
         If RadioButton1.Checked = True Then
@@ -150,16 +150,16 @@ Public Class Form1
         For I1 = 50 To 350 Step 60
             g.DrawLine(Pens.Silver, I1, 50, I1, 350)
             g.DrawLine(Pens.Silver, 50, I1, 350, I1)
-            g.DrawString((100 - ((I1 - 50) / 3).ToString), f20, Brushes.Gray, 10, I1 - 6)
+            g.DrawString((100 - ((I1 - 50) / 3).ToString), f16, Brushes.Gray, 10, I1 - 6)
             ' Each 60 px step is Size * 2 purchases, for example 26 at the first step for 13
             ' kinds.
-            g.DrawString(CInt((I1 - 50) * Size / 30).ToString, f20, Brushes.Gray, I1 - 12, 360)
+            g.DrawString(CInt((I1 - 50) * Size / 30).ToString, f16, Brushes.Gray, I1 - 12, 360)
 
         Next
         '枠組み
         g.DrawRectangle(Pens.DarkGray, 50, 50, 300, 300)
-        g.DrawString("/%", f20, Brushes.DimGray, 10, 20)
-        g.DrawString("/回", f20, Brushes.DimGray, 360, 340)
+        g.DrawString("/%", f16, Brushes.DimGray, 10, 20)
+        g.DrawString("/回", f16, Brushes.DimGray, 360, 340)
         g.DrawString(KEIHOU, f12, Brushes.Black, 60, 20)
 
         For I1 = 1 To NoCount - 1
@@ -172,7 +172,7 @@ Public Class Form1
         'Graphicsオブジェクトを破棄する
         g.Dispose()
 
-        f20.Dispose()
+        f16.Dispose()
         f12.Dispose()
         PictureBox1.Image = bmp
 
