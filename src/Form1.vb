@@ -150,7 +150,7 @@ Public Class Form1
         For I1 = 50 To 350 Step 60
             g.DrawLine(Pens.Silver, I1, 50, I1, 350)
             g.DrawLine(Pens.Silver, 50, I1, 350, I1)
-            g.DrawString((100 - ((I1 - 50) / 3).ToString), f16, Brushes.Gray, 10, I1 - 6)
+            g.DrawString((100 - (I1 - 50) / 3).ToString, f16, Brushes.Gray, 10, I1 - 6)
             ' Each 60 px step is Size * 2 purchases, for example 26 at the first step for 13
             ' kinds.
             g.DrawString(CInt((I1 - 50) * Size / 30).ToString, f16, Brushes.Gray, I1 - 12, 360)
